@@ -1,0 +1,7 @@
+CREATE TABLE TableDatum (
+    Anteckningar MEMO,
+    Birth BIT,
+    Datum VARCHAR(50) NOT NULL PRIMARY KEY,
+    Dinner BIT,
+    Meet BIT
+);
