@@ -1,3 +1,4 @@
+Imports System.IO
 Imports Xunit
 
 Public Class JobTests
@@ -19,6 +20,75 @@ Public Class JobTests
         Dim form = Start()
         AssertMonth(form, New Date(Now.Year, Now.Month, 1))
         Assert.Equal(Now.Year.ToString, form.ComboBoxYear.Text)
+        form.Close()
+    End Sub
+
+    <Fact>
+    Public Sub ChoosingAMonthAndYearRedrawsTheGrid()
+        Dim form = Start()
+        Choose(form, "2027", "Februari")
+        AssertMonth(form, New Date(2027, 2, 1))
+        form.Close()
+    End Sub
+
+    <Fact>
+    Public Sub SelectedDayShowsItsSavedNoteAfterARestart()
+        Dim form = Start()
+        Choose(form, "2026", "Mars")
+        Dim day = Find(form, "date2026-3-5")
+        Click(day)
+        Assert.Equal(Color.Black, day.BackColor)
+        Assert.Equal(528, form.Width)
+        Assert.Equal("2026-3-5", form.TextBoxDatum.Text)
+        Assert.Equal("", form.TextBoxNotes.Text)
+        form.TextBoxNotes.Text = "Tandläkare"
+        form.Button1.PerformClick()
+        form.Close()
+        For Each note In {"Tandläkare", "Flyttad"}
+            form = Start(Directory.GetCurrentDirectory())
+            Choose(form, "2026", "Mars")
+            Click(Find(form, "date2026-3-5"))
+            Assert.Equal(note, form.TextBoxNotes.Text)
+            ' Saving again updates the day's row rather than adding one.
+            form.TextBoxNotes.Text = "Flyttad"
+            form.Button1.PerformClick()
+            Click(Find(form, "date2026-3-6"))
+            Assert.Equal("", form.TextBoxNotes.Text)
+            form.Close()
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub DroppedMarkersStackAtTheDayAndAClickRemovesThem()
+        Dim form = Start()
+        Choose(form, "2026", "December")
+        Dim day = Find(form, "date2026-12-11")
+        Drop(day, "PictureBoxBirth")
+        Drop(day, "PictureBoxMeeting")
+        Drop(day, "PictureBoxMiddag")
+        Dim markers = {Find(form, "pboxBirth11"), Find(form, "pboxMeet11"), Find(form, "pboxDinner11")}
+        Assert.Equal({Color.Red, Color.Blue, Color.SpringGreen}, markers.Select(Function(m) m.BackColor))
+        Assert.Equal({day.Top, day.Top + 5, day.Top + 10}, markers.Select(Function(m) m.Top))
+        Assert.All(markers, Sub(m) Assert.Equal(day.Right, m.Left))
+        Click(markers(1))
+        Assert.Null(Find(form, "pboxMeet11"))
+        form.Close()
+    End Sub
+
+    <Fact>
+    Public Sub MarkersAreKeptWhenLeavingTheMonthAndClosing()
+        Dim form = Start()
+        Choose(form, "2026", "December")
+        Drop(Find(form, "date2026-12-11"), "PictureBoxMeeting")
+        Choose(form, "2026", "November")
+        Drop(Find(form, "date2026-11-3"), "PictureBoxBirth")
+        form.Close()
+        form = Start(Directory.GetCurrentDirectory())
+        Choose(form, "2026", "November")
+        Assert.NotNull(Find(form, "pboxBirth3"))
+        Choose(form, "2026", "December")
+        Assert.NotNull(Find(form, "pboxMeet11"))
+        Assert.Null(Find(form, "pboxBirth11"))
         form.Close()
     End Sub
 End Class
