@@ -108,7 +108,8 @@ Public Class ClassShowDays
         For i = 0 To 3
             For Each NonExistent In formen.Controls
                 If Not NonExistent Is Nothing Then
-                    If (NonExistent.name.ToString.StartsWith("date")) Then
+                    ' The clicked day keeps its colour here, so the check below sees it as clicked.
+                    If (NonExistent.name.ToString.StartsWith("date")) And Not NonExistent Is sender Then
                         NonExistent.backcolor = Color.RoyalBlue
                     End If
                 End If

@@ -59,6 +59,21 @@ Public Class JobTests
     End Sub
 
     <Fact>
+    Public Sub ClickingTheSelectedDayAgainClosesIt()
+        Dim form = Start()
+        Choose(form, "2026", "December")
+        Click(Find(form, "date2026-12-16"))
+        Dim other = Find(form, "date2026-12-17")
+        Click(other)
+        Assert.Equal(Color.RoyalBlue, Find(form, "date2026-12-16").BackColor)
+        Assert.Equal(Color.Black, other.BackColor)
+        Click(other)
+        Assert.Equal(Color.RoyalBlue, other.BackColor)
+        Assert.Equal(392, form.Width)
+        form.Close()
+    End Sub
+
+    <Fact>
     Public Sub DroppedMarkersStackAtTheDayAndAClickRemovesThem()
         Dim form = Start()
         Choose(form, "2026", "December")
