@@ -81,16 +81,17 @@ Public Class Form1
         Dim temper
         For Each temper In Me.Controls
             If temper.name.ToString.StartsWith("pboxMeet") Then
-                ' Monthindex still holds the month that is being left, because the handlers update
-                ' it only after SaveDots returns, so markers are stored under the month they were
-                ' drawn for. Remove(0, 8) strips "pboxMeet" and leaves the day text, e.g.
+                ' Monthindex and Yearindex still hold the month and year that are being left,
+                ' because the handlers update them only after SaveDots returns, so markers are
+                ' stored under the month and year they were drawn for. Remove(0, 8) strips
+                ' "pboxMeet" and leaves the day text, e.g.
                 ' "pboxMeet14" gives "14"; the dinner and birth branches strip 10 and 9
                 ' characters.
-                SaveDot(ComboBoxYear.Text, Monthindex + 1, temper.name.ToString.Remove(0, 8), "meet")
+                SaveDot(Yearindex, Monthindex + 1, temper.name.ToString.Remove(0, 8), "meet")
             ElseIf temper.name.ToString.StartsWith("pboxDinner") Then
-                SaveDot(ComboBoxYear.Text, Monthindex + 1, temper.name.ToString.Remove(0, 10), "dinner")
+                SaveDot(Yearindex, Monthindex + 1, temper.name.ToString.Remove(0, 10), "dinner")
             ElseIf temper.name.ToString.StartsWith("pboxBirth") Then
-                SaveDot(ComboBoxYear.Text, Monthindex + 1, temper.name.ToString.Remove(0, 9), "birth")
+                SaveDot(Yearindex, Monthindex + 1, temper.name.ToString.Remove(0, 9), "birth")
             End If
         Next
         Try

@@ -106,4 +106,18 @@ Public Class JobTests
         Assert.Null(Find(form, "pboxBirth11"))
         form.Close()
     End Sub
+
+    <Fact>
+    Public Sub MarkersLeftByAChangeOfYearKeepTheirYear()
+        Dim form = Start()
+        Choose(form, "2026", "December")
+        Drop(Find(form, "date2026-12-11"), "PictureBoxMiddag")
+        Choose(form, "2027", "December")
+        Assert.Null(Find(form, "pboxDinner11"))
+        Assert.Null(form.DataSetDatum1.TableDatum.FindByDatum("2027-12-11"))
+        Assert.True(form.DataSetDatum1.TableDatum.FindByDatum("2026-12-11").Dinner)
+        Choose(form, "2026", "December")
+        Assert.NotNull(Find(form, "pboxDinner11"))
+        form.Close()
+    End Sub
 End Class
