@@ -87,59 +87,59 @@ Partial Class Form1
         '
         'Label1
         '
-        Me.Label1.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         Me.Label1.Location = New System.Drawing.Point(0, 7)
         Me.Label1.Name = "Label1"
         Me.Label1.Size = New System.Drawing.Size(28, 15)
         Me.Label1.Text = "Mån"
+        Me.Label1.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
         'Label2
         '
-        Me.Label2.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         Me.Label2.Location = New System.Drawing.Point(40, 7)
         Me.Label2.Name = "Label2"
         Me.Label2.Size = New System.Drawing.Size(28, 15)
         Me.Label2.Text = "Tis"
+        Me.Label2.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
         'Label3
         '
-        Me.Label3.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         Me.Label3.Location = New System.Drawing.Point(80, 7)
         Me.Label3.Name = "Label3"
         Me.Label3.Size = New System.Drawing.Size(28, 15)
         Me.Label3.Text = "Ons"
+        Me.Label3.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
         'Label4
         '
-        Me.Label4.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         Me.Label4.Location = New System.Drawing.Point(120, 7)
         Me.Label4.Name = "Label4"
         Me.Label4.Size = New System.Drawing.Size(28, 15)
         Me.Label4.Text = "Tor"
+        Me.Label4.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
         'Label5
         '
-        Me.Label5.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         Me.Label5.Location = New System.Drawing.Point(160, 7)
         Me.Label5.Name = "Label5"
         Me.Label5.Size = New System.Drawing.Size(28, 15)
         Me.Label5.Text = "Fre"
+        Me.Label5.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
         'Label6
         '
-        Me.Label6.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         Me.Label6.Location = New System.Drawing.Point(200, 7)
         Me.Label6.Name = "Label6"
         Me.Label6.Size = New System.Drawing.Size(28, 15)
         Me.Label6.Text = "Lör"
+        Me.Label6.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
         'Label7
         '
-        Me.Label7.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         Me.Label7.Location = New System.Drawing.Point(240, 7)
         Me.Label7.Name = "Label7"
         Me.Label7.Size = New System.Drawing.Size(28, 15)
         Me.Label7.Text = "Sön"
+        Me.Label7.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
         'Panel1
         '
