@@ -13,11 +13,10 @@ Public Class ClassShowDays
         Dim days As Integer
         Dim firstmonday As Integer
         Dim NonExistent As Object
-        ' Disposing a control removes it from formen.Controls while the For Each runs, so one pass
-        ' can skip controls. Repeating the pass removes the leftover day tiles and markers from
-        ' the last month shown.
+        ' Disposing a control removes it from formen.Controls, so each pass walks a copy of the
+        ' collection and removes every day tile and marker from the last month shown.
         For ii = 0 To 5 ' nollställer pictureboxarna samt lablarna
-            For Each NonExistent In formen.Controls
+            For Each NonExistent In New ArrayList(formen.Controls)
                 If Not NonExistent Is Nothing Then
                     ' Every control whose name starts with "date" or "pbox" is removed, so no
                     ' other control on the form may use these prefixes.
