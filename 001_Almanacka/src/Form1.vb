@@ -62,7 +62,8 @@ Public Class Form1
             Dim effect As DragDropEffects = sender.dodragdrop(sender.name, DragDropEffects.All)
         End If
     End Sub
-    'NOT USED!!!!!
+    ' Clears the marker flags of the month that datum begins, e.g. "2024-3-"; SaveDots calls it
+    ' first, so a marker removed from the form is not kept.
     Private Sub SetAllToFalse(ByVal datum As String)
         Dim a As Integer
         For a = 0 To DataSetDatum1.TableDatum.Count - 1
@@ -79,6 +80,7 @@ Public Class Form1
     End Sub
     Private Sub SaveDots()
         Dim temper
+        SetAllToFalse(Yearindex & "-" & (Monthindex + 1) & "-")
         For Each temper In Me.Controls
             If temper.name.ToString.StartsWith("pboxMeet") Then
                 ' Monthindex and Yearindex still hold the month and year that are being left,

@@ -104,6 +104,11 @@ Public Class JobTests
         Choose(form, "2026", "December")
         Assert.NotNull(Find(form, "pboxMeet11"))
         Assert.Null(Find(form, "pboxBirth11"))
+        ' A saved marker that is clicked away stays away.
+        Click(Find(form, "pboxMeet11"))
+        Choose(form, "2026", "November")
+        Choose(form, "2026", "December")
+        Assert.Null(Find(form, "pboxMeet11"))
         form.Close()
     End Sub
 
