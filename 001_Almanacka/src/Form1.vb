@@ -98,7 +98,8 @@ Public Class Form1
         Next
         Try
             OleDbDataAdapter1.Update(DataSetDatum1)
-        Catch
+        Catch ex As Exception
+            MsgBox(ex.Message)
         End Try
 
     End Sub
@@ -269,7 +270,7 @@ Public Class Form1
             Try
                 OleDbDataAdapter1.Update(DataSetDatum1)
             Catch ex As Exception
-
+                MsgBox(ex.Message)
             End Try
         End If
     End Sub
