@@ -9,21 +9,21 @@ Public Class ClassShowDays
         Dim dateout As Object
         Dim i As Integer
         Dim ii As Integer
-        Dim iiyear As Integer
+        Dim monthnumber As Integer
         Dim days As Integer
         Dim firstmonday As Integer
-        Dim NonExistent As Object
+        Dim formcontrol As Object
         ' Disposing a control removes it from formen.Controls, so each pass walks a copy of the
         ' collection and removes every day tile and marker from the last month shown.
         For ii = 0 To 5 ' nollställer pictureboxarna samt lablarna
-            For Each NonExistent In New ArrayList(formen.Controls)
-                If Not NonExistent Is Nothing Then
+            For Each formcontrol In New ArrayList(formen.Controls)
+                If Not formcontrol Is Nothing Then
                     ' Every control whose name starts with "date" or "pbox" is removed, so no
                     ' other control on the form may use these prefixes.
-                    If (NonExistent.name.ToString.StartsWith("date")) Then
-                        NonExistent.dispose()
-                    ElseIf (NonExistent.name.ToString.StartsWith("pbox")) Then
-                        NonExistent.dispose()
+                    If (formcontrol.name.ToString.StartsWith("date")) Then
+                        formcontrol.dispose()
+                    ElseIf (formcontrol.name.ToString.StartsWith("pbox")) Then
+                        formcontrol.dispose()
                     End If
                 End If
             Next
@@ -32,38 +32,38 @@ Public Class ClassShowDays
         ' tiles are already cleared, which leaves the month empty.
         Select Case month1
             Case "Januari"
-                iiyear = 1
+                monthnumber = 1
             Case "Februari"
-                iiyear = 2
+                monthnumber = 2
             Case "Mars"
-                iiyear = 3
+                monthnumber = 3
             Case "April"
-                iiyear = 4
+                monthnumber = 4
             Case "Maj"
-                iiyear = 5
+                monthnumber = 5
             Case "Juni"
-                iiyear = 6
+                monthnumber = 6
             Case "Juli"
-                iiyear = 7
+                monthnumber = 7
             Case "Augusti"
-                iiyear = 8
+                monthnumber = 8
             Case "September"
-                iiyear = 9
+                monthnumber = 9
             Case "Oktober"
-                iiyear = 10
+                monthnumber = 10
             Case "November"
-                iiyear = 11
+                monthnumber = 11
             Case "December"
-                iiyear = 12
+                monthnumber = 12
             Case Else
                 Exit Sub
         End Select
-        dateout = year & "-" & iiyear & "-01" ' datumet läggs in i objektet
+        dateout = year & "-" & monthnumber & "-01" ' datumet läggs in i objektet
         ' This is the offset of the 1st from Monday, 0 to 6. A month starting on a Wednesday gives
         ' 2, so two blank slots come first.
         firstmonday = DatePart(DateInterval.Weekday, dateout, FirstDayOfWeek.Monday, FirstWeekOfYear.FirstFourDays) - 1 ' fördröjning då måndag ej är den första dagen
         ' year is converted from String here, so a year that is not a number throws.
-        days = System.DateTime.DaysInMonth(year, iiyear) ' antal dagar i den valda månaden
+        days = System.DateTime.DaysInMonth(year, monthnumber) ' antal dagar i den valda månaden
         Dim x As Integer = 102
         Dim y As Integer = 45
         Dim countdays As Integer = 1
@@ -74,7 +74,7 @@ Public Class ClassShowDays
                 labeldatum.Text = countdays
                 ' The name holds the date, for example "date2024-3-5". The clearing pass and
                 ' clicking both rely on this format.
-                labeldatum.Name = "date" & year & "-" & iiyear & "-" & countdays
+                labeldatum.Name = "date" & year & "-" & monthnumber & "-" & countdays
                 labeldatum.Location = New Point(x, y)
                 labeldatum.Size = New Size(20, 15)
                 labeldatum.Font = New Font("Microsoft Sans Serif", 6.75!, FontStyle.Regular, GraphicsUnit.Point, CType(0, Byte))
@@ -102,14 +102,14 @@ Public Class ClassShowDays
 
     End Sub
     Private Sub clicking(ByVal sender As Object, ByVal e As System.EventArgs)
-        Dim NonExistent As Object
+        Dim formcontrol As Object
         Dim i As Integer = 0
         For i = 0 To 3
-            For Each NonExistent In formen.Controls
-                If Not NonExistent Is Nothing Then
+            For Each formcontrol In formen.Controls
+                If Not formcontrol Is Nothing Then
                     ' The clicked day keeps its colour here, so the check below sees it as clicked.
-                    If (NonExistent.name.ToString.StartsWith("date")) And Not NonExistent Is sender Then
-                        NonExistent.backcolor = Color.RoyalBlue
+                    If (formcontrol.name.ToString.StartsWith("date")) And Not formcontrol Is sender Then
+                        formcontrol.backcolor = Color.RoyalBlue
                     End If
                 End If
             Next
@@ -118,12 +118,12 @@ Public Class ClassShowDays
             formen.Width = 392
             sender.backcolor = Color.RoyalBlue
         Else
-            For Each NonExistent In formen.Controls
-                If NonExistent.name = "TextBoxDatum" Then
-                    NonExistent.text = ""
+            For Each formcontrol In formen.Controls
+                If formcontrol.name = "TextBoxDatum" Then
+                    formcontrol.text = ""
                 End If
-                If NonExistent.name = "TextBoxNotes" Then
-                    NonExistent.text = ""
+                If formcontrol.name = "TextBoxNotes" Then
+                    formcontrol.text = ""
                 End If
 
             Next
@@ -139,7 +139,7 @@ Public Class ClassShowDays
     End Sub
     Private Sub dragdropsub(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs)
         Try
-            Dim NonExistent As Object
+            Dim formcontrol As Object
             ' If the dropped data has no text, ToString throws. The Catch shows that as a message
             ' box.
             If e.Data.GetData(DataFormats.Text).ToString = "PictureBoxMiddag" Then
@@ -156,10 +156,10 @@ Public Class ClassShowDays
                 AddHandler Picturebox1.Click, AddressOf pboxClick
                 formen.Controls.Add(Picturebox1)
                 ' Man placerar %-cirklen närmast fönster markören pekar på
-                For Each NonExistent In formen.Controls
+                For Each formcontrol In formen.Controls
                     ' Panel1 is sent to the back so it cannot cover the new marker.
-                    If NonExistent.name = "Panel1" Then
-                        NonExistent.sendtoback()
+                    If formcontrol.name = "Panel1" Then
+                        formcontrol.sendtoback()
                     End If
                 Next
             ElseIf e.Data.GetData(DataFormats.Text).ToString = "PictureBoxBirth" Then
@@ -172,9 +172,9 @@ Public Class ClassShowDays
                 AddHandler Picturebox2.Click, AddressOf pboxClick
                 formen.Controls.Add(Picturebox2)
                 ' Man placerar %-cirklen närmast fönster markören pekar på
-                For Each NonExistent In formen.Controls
-                    If NonExistent.name = "Panel1" Then
-                        NonExistent.sendtoback()
+                For Each formcontrol In formen.Controls
+                    If formcontrol.name = "Panel1" Then
+                        formcontrol.sendtoback()
                     End If
                 Next
             ElseIf e.Data.GetData(DataFormats.Text).ToString = "PictureBoxMeeting" Then
@@ -187,9 +187,9 @@ Public Class ClassShowDays
                 AddHandler Picturebox3.Click, AddressOf pboxClick
                 formen.Controls.Add(Picturebox3)
                 ' Man placerar %-cirklen närmast fönster markören pekar på
-                For Each NonExistent In formen.Controls
-                    If NonExistent.name = "Panel1" Then
-                        NonExistent.sendtoback()
+                For Each formcontrol In formen.Controls
+                    If formcontrol.name = "Panel1" Then
+                        formcontrol.sendtoback()
                     End If
                 Next
             End If
