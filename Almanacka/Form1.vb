@@ -59,7 +59,7 @@ Public Class Form1
     Private Sub PictureBoxMeeting_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PictureBoxMeeting.MouseDown, PictureBoxBirth.MouseDown, PictureBoxMiddag.MouseDown
         If e.Button = MouseButtons.Right Then
             ' The drag data is the sender's control name.
-            Dim effect As DragDropEffects = sender.dodragdrop(sender.name, DragDropEffects.All)
+            sender.dodragdrop(sender.name, DragDropEffects.All)
         End If
     End Sub
     ' Clears the marker flags of the month that datum begins, e.g. "2024-3-"; SaveDots calls it
