@@ -19,11 +19,11 @@ public class DataSetDatum : System.Data.DataSet
 
 	protected DataSetDatum(System.Runtime.Serialization.SerializationInfo info, System.Runtime.Serialization.StreamingContext context)
 	{
-		if ((object)Microsoft.VisualBasic.CompilerServices.StringType.FromObject(info.GetValue("XmlSchema", typeof(string))) != null)
+		if ((string)info.GetValue("XmlSchema", typeof(string)) != null)
 		{
 			var ds = new System.Data.DataSet();
-			ds.ReadXmlSchema(new System.Xml.XmlTextReader(new System.IO.StringReader(Microsoft.VisualBasic.CompilerServices.StringType.FromObject(info.GetValue("XmlSchema", typeof(string))))) { XmlResolver = null });
-			if ((object)ds.Tables["TableDatum"] != null)
+			ds.ReadXmlSchema(new System.Xml.XmlTextReader(new System.IO.StringReader((string)info.GetValue("XmlSchema", typeof(string)))) { XmlResolver = null });
+			if (ds.Tables["TableDatum"] != null)
 			{
 				base.Tables.Add(new TableDatumDataTable(ds.Tables["TableDatum"]));
 			}
@@ -78,7 +78,7 @@ public class DataSetDatum : System.Data.DataSet
 		this.Reset();
 		System.Data.DataSet ds = new System.Data.DataSet();
 		ds.ReadXml(reader);
-		if ((object)ds.Tables["TableDatum"] != null)
+		if (ds.Tables["TableDatum"] != null)
 		{
 			base.Tables.Add(new TableDatumDataTable(ds.Tables["TableDatum"]));
 		}
@@ -103,7 +103,7 @@ public class DataSetDatum : System.Data.DataSet
 	internal void InitVars()
 	{
 		this.tableTableDatum = ((TableDatumDataTable)(base.Tables["TableDatum"]));
-		if ((object)this.tableTableDatum != null)
+		if (this.tableTableDatum != null)
 		{
 			this.tableTableDatum.InitVars();
 		}
@@ -166,11 +166,11 @@ public class DataSetDatum : System.Data.DataSet
 			{
 				this.CaseSensitive = table.CaseSensitive;
 			}
-			if ((Microsoft.VisualBasic.CompilerServices.StringType.StrCmp(table.Locale.ToString(), table.DataSet.Locale.ToString(), false) != 0))
+			if ((table.Locale.ToString() != table.DataSet.Locale.ToString()))
 			{
 				this.Locale = table.Locale;
 			}
-			if ((Microsoft.VisualBasic.CompilerServices.StringType.StrCmp(table.Namespace, table.DataSet.Namespace, false) != 0))
+			if ((table.Namespace != table.DataSet.Namespace))
 			{
 				this.Namespace = table.Namespace;
 			}
@@ -381,9 +381,7 @@ public class DataSetDatum : System.Data.DataSet
 			base.OnRowChanged(e);
 			if ((this.TableDatumRowChangedEvent != null))
 			{
-			    var privTableDatumRowChanged = this.TableDatumRowChangedEvent;
-			    if(privTableDatumRowChanged != null)
-				    privTableDatumRowChanged(this, new TableDatumRowChangeEvent(((TableDatumRow)(e.Row)), e.Action));
+				this.TableDatumRowChangedEvent(this, new TableDatumRowChangeEvent(((TableDatumRow)(e.Row)), e.Action));
 			}
 		}
 
@@ -392,9 +390,7 @@ public class DataSetDatum : System.Data.DataSet
 			base.OnRowChanging(e);
 			if ((this.TableDatumRowChangingEvent != null))
 			{
-			    var privTableDatumRowChanging = this.TableDatumRowChangingEvent;
-			    if(privTableDatumRowChanging != null)
-				    privTableDatumRowChanging(this, new TableDatumRowChangeEvent(((TableDatumRow)(e.Row)), e.Action));
+				this.TableDatumRowChangingEvent(this, new TableDatumRowChangeEvent(((TableDatumRow)(e.Row)), e.Action));
 			}
 		}
 
@@ -403,9 +399,7 @@ public class DataSetDatum : System.Data.DataSet
 			base.OnRowDeleted(e);
 			if ((this.TableDatumRowDeletedEvent != null))
 			{
-			    var privTableDatumRowDeleted = this.TableDatumRowDeletedEvent;
-			    if(privTableDatumRowDeleted != null)
-				    privTableDatumRowDeleted(this, new TableDatumRowChangeEvent(((TableDatumRow)(e.Row)), e.Action));
+				this.TableDatumRowDeletedEvent(this, new TableDatumRowChangeEvent(((TableDatumRow)(e.Row)), e.Action));
 			}
 		}
 
@@ -414,9 +408,7 @@ public class DataSetDatum : System.Data.DataSet
 			base.OnRowDeleting(e);
 			if ((this.TableDatumRowDeletingEvent != null))
 			{
-			    var privTableDatumRowDeleting = this.TableDatumRowDeletingEvent;
-			    if(privTableDatumRowDeleting != null)
-				    privTableDatumRowDeleting(this, new TableDatumRowChangeEvent(((TableDatumRow)(e.Row)), e.Action));
+				this.TableDatumRowDeletingEvent(this, new TableDatumRowChangeEvent(((TableDatumRow)(e.Row)), e.Action));
 			}
 		}
 
@@ -442,7 +434,7 @@ public class DataSetDatum : System.Data.DataSet
 			{
 				try
 				{
-					return Microsoft.VisualBasic.CompilerServices.StringType.FromObject(this[this.tableTableDatum.AnteckningarColumn]);
+					return (string)this[this.tableTableDatum.AnteckningarColumn];
 				}
 				catch (System.InvalidCastException e)
 				{
@@ -461,7 +453,7 @@ public class DataSetDatum : System.Data.DataSet
 			{
 				try
 				{
-					return Microsoft.VisualBasic.CompilerServices.BooleanType.FromObject(this[this.tableTableDatum.BirthColumn]);
+					return (bool)this[this.tableTableDatum.BirthColumn];
 				}
 				catch (System.InvalidCastException e)
 				{
@@ -478,7 +470,7 @@ public class DataSetDatum : System.Data.DataSet
 		{
 			get
 			{
-				return Microsoft.VisualBasic.CompilerServices.StringType.FromObject(this[this.tableTableDatum.DatumColumn]);
+				return (string)this[this.tableTableDatum.DatumColumn];
 			}
 			set
 			{
@@ -492,7 +484,7 @@ public class DataSetDatum : System.Data.DataSet
 			{
 				try
 				{
-					return Microsoft.VisualBasic.CompilerServices.BooleanType.FromObject(this[this.tableTableDatum.DinnerColumn]);
+					return (bool)this[this.tableTableDatum.DinnerColumn];
 				}
 				catch (System.InvalidCastException e)
 				{
@@ -511,7 +503,7 @@ public class DataSetDatum : System.Data.DataSet
 			{
 				try
 				{
-					return Microsoft.VisualBasic.CompilerServices.BooleanType.FromObject(this[this.tableTableDatum.MeetColumn]);
+					return (bool)this[this.tableTableDatum.MeetColumn];
 				}
 				catch (System.InvalidCastException e)
 				{
